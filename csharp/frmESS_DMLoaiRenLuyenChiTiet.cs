@@ -1,4 +1,3 @@
-using DevExpress.XtraReports.UI;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
