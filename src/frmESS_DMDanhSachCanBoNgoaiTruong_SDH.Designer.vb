@@ -150,7 +150,7 @@ Partial Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
         'GridColumn6
         '
         Me.GridColumn6.Caption = "Học hàm"
-        Me.GridColumn6.FieldName = "Hoc_ham"
+        Me.GridColumn6.FieldName = "Ten_hoc_ham"
         Me.GridColumn6.Name = "GridColumn6"
         Me.GridColumn6.Visible = True
         Me.GridColumn6.VisibleIndex = 5
