@@ -176,7 +176,7 @@ namespace ESSUtility
             }
             // cmdAdd sets the combo to -1, so a new item cannot be saved until a parent type is
             // chosen.
-            if (Operators.ConditionalCompareObjectLess(cmbCap.SelectedValue, 0, false))
+            if (Operators.ConditionalCompareObjectLess(cmbCap.SelectedIndex, 0, false))
             {
                 ErrorProvider1.SetError(cmbCap, "Phải chọn loại rèn luyện!");
                 cmbCap.Focus();
@@ -323,7 +323,7 @@ namespace ESSUtility
                 // then used to fill the combo.
                 var loai = loaicls.CatalogueLoad("dmLoaiRenLuyen", "", "", "");
                 var table = new System.Data.DataTable();
-                table.Columns.Add(FieldID_loai_rl);
+                table.Columns.Add(FieldID_loai_rl, typeof(int));
                 table.Columns.Add("Ten_loai");
                 foreach (DataRow r in loai.Rows)
                 {
