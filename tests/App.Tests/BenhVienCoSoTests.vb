@@ -38,4 +38,23 @@ Public Class BenhVienCoSoTests
             Assert.Equal({"BV02=Việt Đức"}, Names())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EmptyOrUsedCodeAndEmptyNameRefused()
+        Using screen = Show(New frmESS_DMBenhVienCoSo)
+            Add(screen, "", "Bạch Mai")
+            Assert.Equal({"Chưa nhập mã bệnh viện!"}, Messages)
+            screen.txtMaBV.Text = "BV01"
+            screen.txtTenBV.Text = " "
+            Click(screen.btnSaveAdd)
+            Assert.Equal({"Chưa nhập tên bệnh viện!"}, Messages)
+            Assert.Empty(Names())
+
+            screen.txtTenBV.Text = "Bạch Mai"
+            Click(screen.btnSaveAdd)
+            Add(screen, "BV01", "Bệnh viện khác")
+            Assert.Equal({"Thêm mới thất bại, vui lòng kiểm tra lại mã bệnh viện!"}, Messages)
+            Assert.Equal({"BV01=Bạch Mai"}, Names())
+        End Using
+    End Sub
 End Class
