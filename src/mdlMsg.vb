@@ -1,6 +1,9 @@
 Namespace ESSUtility
     Public Module mdlMsg
-        ''' <summary>Shows a message box and returns the user's answer.</summary>
+        ''' <summary>
+        ''' Shows a message box and returns the user's answer. The standard message box lays out its
+        ''' own text, so alignment is taken but not applied.
+        ''' </summary>
         Public Function Thongbao(message As String, style As MsgBoxStyle, title As String, alignment As ContentAlignment) As MsgBoxResult
             Dim buttons = CType(style And &HF, MessageBoxButtons)
             Dim icon = CType(style And &H70, MessageBoxIcon)
