@@ -56,7 +56,7 @@ CREATE TABLE dmGiaiThuongNCKH (
 
 CREATE TABLE dmHoanCanhGiaDinh (
     Id_hc int IDENTITY(1,1) PRIMARY KEY,
-    Ma_hoan_canh nvarchar(20) NOT NULL UNIQUE,
+    Ma_hoan_canh nvarchar(20) NOT NULL,
     Ten_hoan_canh nvarchar(50) NOT NULL,
     Mo_ta nvarchar(500) NULL
 );
@@ -68,8 +68,8 @@ CREATE TABLE dmLoaiRenLuyen (
 
 CREATE TABLE dmLoaiRenLuyenChiTiet (
     ID_loai_rl_ct int IDENTITY(1,1) PRIMARY KEY,
-    ID_loai_rl int NOT NULL REFERENCES dmLoaiRenLuyen (ID_loai_rl),
-    Ky_hieu_ct nvarchar(10) NOT NULL UNIQUE,
+    ID_loai_rl int NOT NULL,
+    Ky_hieu_ct nvarchar(10) NOT NULL,
     Ten_loai_ct nvarchar(1000) NOT NULL,
     Diem_ct nvarchar(10) NULL
 );

@@ -27,9 +27,7 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Utils.ImageCollection)
                 mImages = value
-                Dim index = ImageIndex
                 MyBase.ImageList = If(value Is Nothing, Nothing, value.ImageList)
-                ImageIndex = index
             End Set
         End Property
     End Class
