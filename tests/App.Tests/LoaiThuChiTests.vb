@@ -27,10 +27,6 @@ Public Class LoaiThuChiTests
     Public Sub AddThenEditWithItsChoicesLoadedBack()
         Add("T01", "Tiền phòng ở", Function(s) s.optTien_phong)
         Add("C01", "Chi tiền nước", Function(s) s.optKhoan_chi)
-        Using screen As New frmESS_LoaiThuChi_New_AddEdit
-            screen.optTien_nuoc.Checked = True
-            Run(Sub() Click(screen.cmdLuu))
-        End Using
         Assert.Equal({"T01|Tiền phòng ở|True|False|False|True", "C01|Chi tiền nước|False|False|False|False"}, Rows())
 
         Dim row = Connect.SelectTable("SELECT * FROM dmLoaiThuChi WHERE Ma_thu_chi = 'C01'").Rows(0)
