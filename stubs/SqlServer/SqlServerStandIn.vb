@@ -167,8 +167,19 @@ Namespace SqlServerStandIn
             Return Prepared().ExecuteScalar()
         End Function
 
+        ''' <summary>
+        ''' The rows as SQL Server hands them on: SQLite calls a column NOT NULL after its table even
+        ''' where an outer join leaves it empty, so every column of the result allows nulls.
+        ''' </summary>
         Protected Overrides Function ExecuteDbDataReader(behavior As CommandBehavior) As DbDataReader
-            Return Prepared().ExecuteReader(behavior)
+            Dim result = New DataSet With {.EnforceConstraints = False}.Tables.Add()
+            Using reader = Prepared().ExecuteReader(behavior)
+                result.Load(reader)
+            End Using
+            For Each column As DataColumn In result.Columns
+                column.AllowDBNull = True
+            Next
+            Return result.CreateDataReader()
         End Function
 
         Protected Overrides Function CreateDbParameter() As DbParameter
