@@ -1,6 +1,8 @@
 Imports ESSConnect
 Namespace ESSUtility
 Public Class frmESS_DMBenhVienCoSo
+    ' The code of the row that Edit opened; Save edit finds the row by it.
+    Private MaBVDangSua As String = ""
 
     Private Sub SetEnable(ByVal status As Boolean)
         txtMaBV.Enabled = status
@@ -72,9 +74,9 @@ Public Class frmESS_DMBenhVienCoSo
                 Thongbao("Chưa nhập tên bệnh viện!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                 Exit Sub
             End If
-            ' Rows are matched by the code currently in the text box.
+            ' The row is matched by the code it had when Edit was clicked, so the code itself may change.
             Dim strSql = "Update dmDonViBenhVien set mabenhvien = N'" & txtMaBV.Text.Trim().Replace("'", "''") & "' , tenbenhvien =  N'" & txtTenBV.Text.Trim().Replace("'", "''") &
-                         "' where mabenhvien = N'" & txtMaBV.Text.Trim().Replace("'", "''") & "'"
+                         "' where mabenhvien = N'" & MaBVDangSua.Replace("'", "''") & "'"
             Dim Re As Integer = Connect.Execute(strSql)
             Thongbao("Sửa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             btnEdit.Visible = True
@@ -91,21 +93,22 @@ Public Class frmESS_DMBenhVienCoSo
     End Sub
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
+        If grvDMBenhVien.GetFocusedDataRow() Is Nothing Then Exit Sub
         btnEdit.Visible = False
         btnSaveEdit.Visible = True
         SetEnable(True)
         btnAdd.Enabled = False
         btnSaveAdd.Enabled = False
         btnDelete.Enabled = False
-        ' Needs a focused row; this handler has no Try, so an empty grid fails here.
         txtMaBV.Text = grvDMBenhVien.GetFocusedDataRow()("MaBenhVien")
         txtTenBV.Text = grvDMBenhVien.GetFocusedDataRow()("TenBenhVien")
+        MaBVDangSua = txtMaBV.Text.Trim()
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         Try
             ' Deletes only the focused row; rows ticked in the Chọn column are ignored.
-            Dim strSql = "Delete dmDonViBenhVien where mabenhvien = '" & grvDMBenhVien.GetFocusedDataRow()("MaBenhVien").ToString.Trim().Replace("'", "''") & "'"
+            Dim strSql = "Delete dmDonViBenhVien where mabenhvien = N'" & grvDMBenhVien.GetFocusedDataRow()("MaBenhVien").ToString.Trim().Replace("'", "''") & "'"
             Dim Re As Integer = Connect.Execute(strSql)
             Thongbao("Xóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             btnEdit.Visible = True

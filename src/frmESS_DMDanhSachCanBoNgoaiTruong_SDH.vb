@@ -61,19 +61,31 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
             'Ngày sinh
             If grvDanhSach.GetFocusedRowCellValue("Ngay_sinh").ToString() <> "" Then
                 dtpNgay_sinh.Value = CDate(grvDanhSach.GetFocusedRowCellValue("Ngay_sinh"))
+            Else
+                dtpNgay_sinh.Value = Today
             End If
             cmbID_gioi_tinh.SelectedValue = grvDanhSach.GetFocusedRowCellValue("ID_gioi_tinh")
 
-            ' When a lookup ID is null, the combo keeps the previous row's selection. Gender is
-            ' assigned without this check.
+            ' When a lookup ID is null, the combo shows no selection, so no value of the previous
+            ' row is saved with this one; -1 is set twice because a bound combo may go back to its
+            ' first row on the first. Gender is assigned without this check.
             If grvDanhSach.GetFocusedRowCellValue("ID_hoc_ham").ToString() <> "" Then
                 cmbID_hoc_ham.SelectedValue = grvDanhSach.GetFocusedRowCellValue("ID_hoc_ham")
+            Else
+                cmbID_hoc_ham.SelectedIndex = -1
+                cmbID_hoc_ham.SelectedIndex = -1
             End If
             If grvDanhSach.GetFocusedRowCellValue("ID_hoc_vi").ToString() <> "" Then
                 cmbID_hoc_vi.SelectedValue = grvDanhSach.GetFocusedRowCellValue("ID_hoc_vi")
+            Else
+                cmbID_hoc_vi.SelectedIndex = -1
+                cmbID_hoc_vi.SelectedIndex = -1
             End If
             If grvDanhSach.GetFocusedRowCellValue("CQ_CongTac").ToString() <> "" Then
                 cbbCoQuan.SelectedValue = grvDanhSach.GetFocusedRowCellValue("CQ_CongTac")
+            Else
+                cbbCoQuan.SelectedIndex = -1
+                cbbCoQuan.SelectedIndex = -1
             End If
 
             txtSo_tai_khoan.Text = grvDanhSach.GetFocusedRowCellValue("So_tai_khoan").ToString()
@@ -111,13 +123,13 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
             If Ma_cb.Trim() <> "" Then
                 ' Single quotes are doubled so the code stays inside the SQL literal. The grid
                 ' reloads only when a nonzero count comes back. With no focused row the lookup
-                ' throws, and the Catch ends the click with nothing changed.
+                ' throws, and the Catch shows the error with nothing changed.
                 If clsDanhMuc.Execute_Insert("DELETE SDH_CanBoNgoaiTruong WHERE Ma_cb = '" & Ma_cb.Replace("'", "''") & "'") <> 0 Then
                     ReloadDataGridView()
                 End If
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -216,7 +228,7 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
             End If
 
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -227,7 +239,7 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
     Private Function ValidForm() As Boolean
         Dim ss As String = ""
         ValidForm = True
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
 
         If txtMa_cb.Text = "" Then
             ErrorProvider1.SetError(txtMa_cb, "Bạn phải nhập dữ liệu!")

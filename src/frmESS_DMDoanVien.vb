@@ -88,7 +88,7 @@ Public Class frmESS_DMDoanVien
 
         Dim errorMessage As String = ""
         Dim pass As Boolean = True
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
         If txtTen.Text = "" Then
             ErrorProvider1.SetError(txtTen, "Bạn phải nhập tên!")
             txtTen.Focus()
@@ -161,7 +161,7 @@ Public Class frmESS_DMDoanVien
             VisibleCmd(True)
             loaded = True
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdAdd_Click(sender As System.Object, e As System.EventArgs) Handles cmdAdd.Click
@@ -201,7 +201,7 @@ Public Class frmESS_DMDoanVien
                 End If
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -231,6 +231,7 @@ Public Class frmESS_DMDoanVien
                 edit = False
             End If
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -245,8 +246,8 @@ Public Class frmESS_DMDoanVien
     End Sub
     Private Sub DataGridViewDM_SelectionChanged(sender As Object, e As System.EventArgs) Handles DataGridViewDM.SelectionChanged
         ' Skipped until Load has finished, because binding the grid raises SelectionChanged before
-        ' the columns and captions are ready.
-        If loaded Then
+        ' the columns and captions are ready, and when a reload leaves no row current.
+        If loaded AndAlso DataGridViewDM.CurrentRow IsNot Nothing Then
             CheckSelectedGridView()
         End If
     End Sub

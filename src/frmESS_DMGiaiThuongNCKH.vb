@@ -81,8 +81,8 @@ Public Class frmESS_DMGiaiThuongNCKH
 
     Private Sub GetValueFromUI()
         ' The score text is converted to Double here, so ValidForm's IsNumeric check must run
-        ' first. Otherwise a non-numeric score throws and the caller's empty Catch silently skips
-        ' the save.
+        ' first. Otherwise a non-numeric score throws and the caller's Catch shows the error instead
+        ' of saving.
         ValueDiem = txtDiem.Text
         ValueTen = txtTen.Text
     End Sub
@@ -90,7 +90,7 @@ Public Class frmESS_DMGiaiThuongNCKH
     Private Function ValidForm() As Boolean
         Dim strError As String = ""
         ValidForm = True
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
         If txtTen.Text = "" Then
             ErrorProvider1.SetError(txtTen, "Bạn phải nhập tên!")
             txtTen.Focus()
@@ -174,7 +174,7 @@ Public Class frmESS_DMGiaiThuongNCKH
             VisibleCmd(True)
             loaded = True
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -223,7 +223,7 @@ Public Class frmESS_DMGiaiThuongNCKH
             End If
 
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -251,7 +251,7 @@ Public Class frmESS_DMGiaiThuongNCKH
             End If
 
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -265,10 +265,10 @@ Public Class frmESS_DMGiaiThuongNCKH
     End Sub
 
     Private Sub DataGridViewDM_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewDM.SelectionChanged
-        ' Binding the grid during Load raises SelectionChanged before any row is current. Without
-        ' this guard, CheckSelectedGridView would show its "no record selected" message while the
-        ' form opens.
-        If Not loaded Then
+        ' Binding the grid during Load, or to an empty list, raises SelectionChanged with no row
+        ' current. Without this guard, CheckSelectedGridView would show its "no record selected"
+        ' message while the form opens or after the last row is deleted.
+        If Not loaded OrElse DataGridViewDM.CurrentRow Is Nothing Then
             Exit Sub
         End If
 

@@ -18,7 +18,7 @@ Public Class frmESS_LoaiGiayTo_ThemMoi
     Private Function ValidForm() As Boolean
         Dim text_msg As String = ""
         Dim ret As Boolean = True
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
         If txtTen_lua_chon.Text = "" Then
             ErrorProvider1.SetError(txtTen_lua_chon, "Bạn phải nhập dữ liệu!")
             txtTen_lua_chon.Focus()
@@ -84,6 +84,7 @@ Public Class frmESS_LoaiGiayTo_ThemMoi
 
 
         Catch ex As Exception
+            mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -131,6 +132,7 @@ Public Class frmESS_LoaiGiayTo_ThemMoi
                 ReloadDataGridView()
             End If
         Catch ex As Exception
+            mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub
@@ -160,6 +162,7 @@ Public Class frmESS_LoaiGiayTo_ThemMoi
                 edit = False
             End If
         Catch ex As Exception
+            mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub

@@ -29,13 +29,22 @@ Public Class BenhVienCoSoTests
 
             Click(screen.btnEdit)
             Assert.Equal("BV01", screen.txtMaBV.Text)
+            screen.txtMaBV.Text = "BV09"
             screen.txtTenBV.Text = "Bệnh viện Bạch Mai"
             Click(screen.btnSaveEdit)
-            Assert.Equal({"BV01=Bệnh viện Bạch Mai", "BV02=Việt Đức"}, Names())
+            Assert.Equal({"BV09=Bệnh viện Bạch Mai", "BV02=Việt Đức"}, Names())
 
             Click(screen.btnDelete)
             Assert.Equal({"Xóa thành công!"}, Messages)
             Assert.Equal({"BV02=Việt Đức"}, Names())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditOnAnEmptyListStaysInBrowseMode()
+        Using screen = Show(New frmESS_DMBenhVienCoSo)
+            Click(screen.btnEdit)
+            Assert.True(screen.btnEdit.Visible AndAlso screen.btnAdd.Enabled AndAlso screen.btnDelete.Enabled)
         End Using
     End Sub
 

@@ -66,6 +66,30 @@ Public Class CanBoNgoaiTruongSdhTests
     End Sub
 
     <Fact>
+    Public Sub RowWithoutLookupsOrBirthDateKeepsNoneOfThePreviousRowsAndAFailedSaveIsReported()
+        Connect.Execute("INSERT INTO dmDonViBenhVien (MaBenhVien, TenBenhVien) VALUES ('BV01', N'Bạch Mai')")
+        Connect.Execute("INSERT INTO SDH_CanBoNgoaiTruong (Ma_cb, Ho_ten, Ngay_sinh, ID_gioi_tinh, CQ_CongTac, ID_hoc_ham, ID_hoc_vi) " &
+                        "VALUES ('CB01', N'Nguyễn Văn A', '1970-05-01', 1, 'BV01', 2, 2), ('CB02', N'Trần Thị B', NULL, 2, NULL, NULL, NULL)")
+        Using screen = Show(New frmESS_DMDanhSachCanBoNgoaiTruong_SDH)
+            Grid(screen).CurrentCell = Grid(screen).Rows(1).Cells(1)
+            Grid(screen).CurrentCell = Grid(screen).Rows(0).Cells(1)
+            Grid(screen).CurrentCell = Grid(screen).Rows(1).Cells(1)
+            Assert.Equal({-1, -1, -1}, {screen.cmbID_hoc_ham.SelectedIndex, screen.cmbID_hoc_vi.SelectedIndex, screen.cbbCoQuan.SelectedIndex})
+            Assert.NotEqual(#1970-05-01#, screen.dtpNgay_sinh.Value.Date)
+
+            Click(screen.cmdEdit)
+            Click(screen.cmdSave)
+            Assert.Equal({"CB01|Nguyễn Văn A|1|2|2|BV01|", "CB02|Trần Thị B|2|0|0||"}, Staff())
+
+            Connect.Execute("DROP TABLE SDH_CanBoNgoaiTruong")
+            Click(screen.cmdEdit)
+            Click(screen.cmdSave)
+            Assert.Single(Messages)
+            Assert.True(screen.cmdSave.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AddRefusesACodeUsedByStaffInEitherTable()
         Connect.Execute("INSERT INTO PLAN_GiaoVien (Ma_cb) VALUES ('GV01')")
         Using screen = Show(New frmESS_DMDanhSachCanBoNgoaiTruong_SDH)

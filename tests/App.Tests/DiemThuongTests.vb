@@ -64,4 +64,14 @@ Public Class DiemThuongTests
             Assert.True(screen.cmdSave.Visible)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FailedSaveIsReported()
+        Using screen = CType(Open(NameOf(frmESS_DMDoanVien)), frmESS_DMDoanVien)
+            Connect.Execute("DROP TABLE dmChucDanhDoanVien")
+            Add(screen, "Bí thư", "2")
+            Assert.Single(Messages)
+            Assert.True(screen.cmdSave.Visible)
+        End Using
+    End Sub
 End Class

@@ -37,6 +37,13 @@ Public Class LoaiGiayToTests
             screen.DataGridViewDM.CurrentCell = screen.DataGridViewDM.Rows(0).Cells("Ten_lua_chon")
             Click(screen.cmdDelete)
             Assert.Equal({"Bản sao công chứng"}, Options(5))
+
+            Connect.Execute("DROP TABLE STU_LoaiGiayTo_LuaChon")
+            Click(screen.cmdAdd)
+            screen.txtTen_lua_chon.Text = "Bản dịch"
+            Click(screen.cmdSave)
+            Assert.Single(Messages)
+            Assert.True(screen.cmdSave.Visible)
         End Using
     End Sub
 
