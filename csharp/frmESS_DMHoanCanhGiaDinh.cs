@@ -115,7 +115,7 @@ namespace ESSUtility
             // Kiểm tra nhập
             functionReturnValue = true;
             // Xóa lỗi cũ
-            ErrorProvider1.Dispose();
+            ErrorProvider1.Clear();
             if ((txtMa.Text ?? "") == "")
             {
                 ErrorProvider1.SetError(txtMa, "Bạn phải nhập mã!");
@@ -148,10 +148,10 @@ namespace ESSUtility
                 }
             }
 
-            if (txtMoTa.Text.Length > 50)
+            if (txtMoTa.Text.Length > 500)
             {
                 {
-                    ErrorProvider1.SetError(txtMoTa, "Tên quá dài, chỉ được nhập " + Conversions.ToString(500) + " ký tự!");
+                    ErrorProvider1.SetError(txtMoTa, "Mô tả quá dài, chỉ được nhập " + Conversions.ToString(500) + " ký tự!");
                     txtMoTa.Focus();
                     functionReturnValue = false;
                 }
@@ -237,7 +237,7 @@ namespace ESSUtility
             }
             catch (Exception ex)
             {
-            
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
@@ -245,6 +245,7 @@ namespace ESSUtility
         {
             System.Drawing.Brush brush = new System.Drawing.Drawing2D.LinearGradientBrush(new Rectangle(0, 0, this.Width, this.Height), mdlCommon.gBgColor1, mdlCommon.gBgColor2, 90.0f);
             e.Graphics.FillRectangle(brush, 0, 0, this.Width, this.Height);
+            brush.Dispose();
         }
 
         private void cmdAdd_Click(object sender, EventArgs e)
@@ -293,7 +294,7 @@ namespace ESSUtility
             }
             catch (Exception ex)
             {
-               
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
@@ -343,7 +344,7 @@ namespace ESSUtility
             }
             catch (Exception ex)
             {
-              
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
@@ -361,7 +362,7 @@ namespace ESSUtility
 
         private void DataGridViewDM_SelectionChanged(object sender, EventArgs e)
         {
-            if (!loaded)
+            if (!loaded || DataGridViewDM.CurrentRow == null)
                 return;
             CheckSelectedGridView();
         }

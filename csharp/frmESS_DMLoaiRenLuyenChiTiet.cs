@@ -138,7 +138,7 @@ namespace ESSUtility
             functionReturnValue = true;
             // Every check below runs and sets its own error, so several fields can be flagged at
             // once. Focus ends on the last failing field.
-            ErrorProvider1.Dispose();
+            ErrorProvider1.Clear();
             if (txtMa.Text == "")
             {
                 ErrorProvider1.SetError(txtMa, "Bạn phải nhập mã!");
@@ -341,8 +341,9 @@ namespace ESSUtility
                 // the combo, captions and grid are set up.
                 loaded = true;
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                mdlMsg.Thongbao(ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
@@ -353,6 +354,7 @@ namespace ESSUtility
             // sized to the whole form.
             brush = new LinearGradientBrush(new Rectangle(0, 0, this.Width, this.Height), mdlCommon.gBgColor1, mdlCommon.gBgColor2, 90.0F);
             e.Graphics.FillRectangle(brush, 0, 0, this.Width, this.Height);
+            brush.Dispose();
         }
 
         private void cmdAdd_Click(object sender, EventArgs e)
@@ -444,7 +446,7 @@ namespace ESSUtility
                             GetValueFromUI();
                             // The row is found by its ID, so the code itself may change in an
                             // update.
-                            cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldOther, ValueOther);
+                            cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldOther, ValueOther, FieldID_loai_rl, ValueID_loai_rl.ToString());
                             ReloadDataGridView();
                             edit = false;
                         }
@@ -452,14 +454,14 @@ namespace ESSUtility
                     else
                     {
                         GetValueFromUI();
-                        cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldOther, ValueOther);
+                        cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldOther, ValueOther, FieldID_loai_rl, ValueID_loai_rl.ToString());
                         ReloadDataGridView();
                         edit = false;
                     }
                 }
-                // Shown whenever no exception occurred, including when a duplicate code stopped
-                // the save.
-                mdlMsg.Thongbao("Bạn đã cập nhật thành công !", Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                // Shown only when the save went through: a duplicate code leaves add or edit set.
+                if (!add && !edit)
+                    mdlMsg.Thongbao("Bạn đã cập nhật thành công !", Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
             catch (Exception ex)
             {

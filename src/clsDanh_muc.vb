@@ -32,11 +32,13 @@ Namespace ESSUtility
 
         ''' <summary>Writes the given fields to the row whose FieldID equals ID.</summary>
         Public Function CatalogueUpdate(TableName As String, FieldID As String, ID As Object, Field1 As String, Value1 As String,
-                                        Field2 As String, Value2 As String, Optional Field3 As String = "", Optional Value3 As String = "") As Integer
+                                        Field2 As String, Value2 As String, Optional Field3 As String = "", Optional Value3 As String = "",
+                                        Optional Field4 As String = "", Optional Value4 As String = "") As Integer
             Dim fields As New List(Of String), values As New List(Of Object)
             AddPair(fields, values, Field1, Value1)
             AddPair(fields, values, Field2, Value2)
             AddPair(fields, values, Field3, Value3)
+            AddPair(fields, values, Field4, Value4)
             Dim sets = fields.Select(Function(f, i) f & " = @p" & i)
             values.Add(ID)
             Return Connect.Execute("UPDATE " & TableName & " SET " & String.Join(", ", sets) & " WHERE " & FieldID & " = @p" & fields.Count, values.ToArray())

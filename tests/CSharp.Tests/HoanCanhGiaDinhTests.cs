@@ -43,6 +43,11 @@ public class HoanCanhGiaDinhTests
             screen.DataGridViewDM.CurrentCell = screen.DataGridViewDM.Rows[0].Cells["Ten_hoan_canh"];
             Ui.Click(screen.cmdDelete);
             Assert.Equal(new[] { "MCC|Mồ côi|Mồ côi cả cha lẫn mẹ" }, Rows());
+
+            Connect.Execute("DROP TABLE dmHoanCanhGiaDinh");
+            Add(screen, "HN", "Hộ nghèo", "");
+            Assert.Single(Ui.Messages);
+            Assert.True(screen.cmdSave.Visible);
         }
     }
 

@@ -38,13 +38,14 @@ public class LoaiRenLuyenChiTietTests
             screen.DataGridViewDM.CurrentCell = screen.DataGridViewDM.Rows[1].Cells["Ten_loai_ct"];
             Ui.Click(screen.cmdEdit);
             Assert.Equal("Chấp hành nội quy", screen.cmbCap.Text);
+            screen.cmbCap.SelectedIndex = 2;
             screen.txtOther.Text = "-10";
             Ui.Click(screen.cmdSave);
-            Assert.Equal(new[] { "1|HT1|Đi học đầy đủ|10", "2|NQ1|Vi phạm nội quy|-10" }, Rows());
+            Assert.Equal(new[] { "1|HT1|Đi học đầy đủ|10", "3|NQ1|Vi phạm nội quy|-10" }, Rows());
 
             screen.DataGridViewDM.CurrentCell = screen.DataGridViewDM.Rows[0].Cells["Ten_loai_ct"];
             Ui.Click(screen.cmdDelete);
-            Assert.Equal(new[] { "2|NQ1|Vi phạm nội quy|-10" }, Rows());
+            Assert.Equal(new[] { "3|NQ1|Vi phạm nội quy|-10" }, Rows());
         }
     }
 
@@ -60,7 +61,7 @@ public class LoaiRenLuyenChiTietTests
 
             Add(screen, 0, "HT1", "Đi học đầy đủ", "10");
             Add(screen, 2, "HT1", "Tham gia phong trào", "5");
-            Assert.Equal(new[] { "\"HT1\" đã tồn tại!", "Bạn đã cập nhật thành công !" }, Ui.Messages);
+            Assert.Equal(new[] { "\"HT1\" đã tồn tại!" }, Ui.Messages);
             Assert.Equal(new[] { "1|HT1|Đi học đầy đủ|10" }, Rows());
         }
     }
