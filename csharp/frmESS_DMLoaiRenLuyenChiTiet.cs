@@ -32,8 +32,6 @@ namespace ESSUtility
         private const string HeadCap = "Loại rèn luyện";
 
         private clsDanh_muc cls = new clsDanh_muc();
-        private string CurrentID = "";
-        private int Index = -1;
 
         private int ValueID_loai_rl = 0;
         private int ValueID = 0;
@@ -53,59 +51,47 @@ namespace ESSUtility
             DataGridViewDM.AllowUserToAddRows = false;
             //add ID
             System.Windows.Forms.DataGridViewTextBoxColumn dgrID = new System.Windows.Forms.DataGridViewTextBoxColumn();
-            {
-                var withBlock = dgrID;
-                withBlock.Name = FieldID;
-                withBlock.DataPropertyName = FieldID;
-                withBlock.HeaderText = "id";
-                withBlock.Width = 10;
-                withBlock.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter;
-                withBlock.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
-                withBlock.ReadOnly = false;
-                withBlock.Visible = false;
-            }
+            dgrID.Name = FieldID;
+            dgrID.DataPropertyName = FieldID;
+            dgrID.HeaderText = "id";
+            dgrID.Width = 10;
+            dgrID.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter;
+            dgrID.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
+            dgrID.ReadOnly = false;
+            dgrID.Visible = false;
             DataGridViewDM.Columns.Add(dgrID);
 
             //add Ma
             System.Windows.Forms.DataGridViewTextBoxColumn dgrMa = new System.Windows.Forms.DataGridViewTextBoxColumn();
-            {
-                var withBlock = dgrMa;
-                withBlock.Name = FieldMa;
-                withBlock.DataPropertyName = FieldMa;
-                withBlock.HeaderText = HeadMa;
-                withBlock.Width = 100;
-                withBlock.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter;
-                withBlock.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
-                withBlock.ReadOnly = false;
-            }
+            dgrMa.Name = FieldMa;
+            dgrMa.DataPropertyName = FieldMa;
+            dgrMa.HeaderText = HeadMa;
+            dgrMa.Width = 100;
+            dgrMa.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter;
+            dgrMa.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
+            dgrMa.ReadOnly = false;
             DataGridViewDM.Columns.Add(dgrMa);
 
             //add Ten
             System.Windows.Forms.DataGridViewTextBoxColumn dgrTen = new System.Windows.Forms.DataGridViewTextBoxColumn();
-            {
-                var withBlock = dgrTen;
-                withBlock.Name = FieldTen;
-                withBlock.DataPropertyName = FieldTen;
-                withBlock.HeaderText = HeadTen;
-                withBlock.Width = 400;
-                withBlock.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
-                withBlock.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
-                withBlock.ReadOnly = false;
-            }
+            dgrTen.Name = FieldTen;
+            dgrTen.DataPropertyName = FieldTen;
+            dgrTen.HeaderText = HeadTen;
+            dgrTen.Width = 400;
+            dgrTen.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
+            dgrTen.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
+            dgrTen.ReadOnly = false;
             DataGridViewDM.Columns.Add(dgrTen);
 
             //add Other
             System.Windows.Forms.DataGridViewTextBoxColumn dgrOther = new System.Windows.Forms.DataGridViewTextBoxColumn();
-            {
-                var withBlock = dgrOther;
-                withBlock.Name = FieldOther;
-                withBlock.DataPropertyName = FieldOther;
-                withBlock.HeaderText = HeadOther;
-                withBlock.Width = 50;
-                withBlock.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
-                withBlock.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
-                withBlock.ReadOnly = false;
-            }
+            dgrOther.Name = FieldOther;
+            dgrOther.DataPropertyName = FieldOther;
+            dgrOther.HeaderText = HeadOther;
+            dgrOther.Width = 50;
+            dgrOther.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
+            dgrOther.HeaderCell.Style.Alignment = DataGridViewContentAlignment.TopCenter;
+            dgrOther.ReadOnly = false;
             DataGridViewDM.Columns.Add(dgrOther);
         }
 
@@ -134,8 +120,7 @@ namespace ESSUtility
 
         private bool ValidForm()
         {
-            bool functionReturnValue;
-            functionReturnValue = true;
+            bool valid = true;
             // Every check below runs and sets its own error, so several fields can be flagged at
             // once. Focus ends on the last failing field.
             ErrorProvider1.Clear();
@@ -143,46 +128,46 @@ namespace ESSUtility
             {
                 ErrorProvider1.SetError(txtMa, "Bạn phải nhập mã!");
                 txtMa.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
             if (txtTen.Text == "")
             {
                 ErrorProvider1.SetError(txtTen, "Bạn phải nhập tên!");
                 txtTen.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
             // The code box accepts up to 10 characters, but only codes of 1 to 5 characters pass
             // here.
             if (txtMa.Text.Length > 5)
             {
-                ErrorProvider1.SetError(txtMa, "Mã quá dài, chỉ được nhập " + Conversions.ToString(5) + " ký tự!");
+                ErrorProvider1.SetError(txtMa, "Mã quá dài, chỉ được nhập 5 ký tự!");
                 txtMa.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
 
             // The name box accepts up to 1000 characters, but only names of up to 250 pass here.
             if (txtTen.Text.Length > 250)
             {
-                ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập " + Conversions.ToString(250) + " ký tự!");
+                ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập 250 ký tự!");
                 txtTen.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
             // An empty score is accepted. Only non-empty text has to be numeric.
             if (txtOther.Text.Length > 0 && Information.IsNumeric(txtOther.Text) == false)
             {
                 ErrorProvider1.SetError(txtOther, "Phải nhập số!");
                 txtOther.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
             // cmdAdd sets the combo to -1, so a new item cannot be saved until a parent type is
             // chosen.
-            if (Operators.ConditionalCompareObjectLess(cmbCap.SelectedIndex, 0, false))
+            if (cmbCap.SelectedIndex < 0)
             {
                 ErrorProvider1.SetError(cmbCap, "Phải chọn loại rèn luyện!");
                 cmbCap.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
-            return functionReturnValue;
+            return valid;
         }
 
         /// <summary>
@@ -191,46 +176,19 @@ namespace ESSUtility
         /// </summary>
         private void VisibleCmd(bool status)
         {
-            {
-                var withBlock = cmdAdd;
-                withBlock.Visible = status;
-            }
-            {
-                var withBlock = cmdEdit;
-                withBlock.Visible = status;
-            }
-            {
-                var withBlock = cmdDelete;
-                withBlock.Visible = status;
-            }
-            {
-                var withBlock = cmdSave;
-                withBlock.Visible = !status;
-            }
-            {
-                var withBlock = cmdCancel;
-                withBlock.Visible = !status;
-            }
+            cmdAdd.Visible = status;
+            cmdEdit.Visible = status;
+            cmdDelete.Visible = status;
+            cmdSave.Visible = !status;
+            cmdCancel.Visible = !status;
         }
 
         private void EnableTextBox(bool status)
         {
-            {
-                var withBlock = txtMa;
-                withBlock.Enabled = status;
-            }
-            {
-                var withBlock = txtTen;
-                withBlock.Enabled = status;
-            }
-            {
-                var withBlock = txtOther;
-                withBlock.Enabled = status;
-            }
-            {
-                var withBlock = cmbCap;
-                withBlock.Enabled = status;
-            }
+            txtMa.Enabled = status;
+            txtTen.Enabled = status;
+            txtOther.Enabled = status;
+            cmbCap.Enabled = status;
         }
 
         private void ReloadDataGridView()
@@ -250,18 +208,14 @@ namespace ESSUtility
         {
             // Any exception, such as having no current row, leaves the result false, so callers
             // treat it as "nothing selected".
-            bool functionReturnValue = default(bool);
+            bool selected = false;
             try
             {
                 var dv = (DataView)DataGridViewDM.DataSource;
                 // An empty list counts as no selection, so Edit and Delete do nothing.
                 if (dv.Count == 0)
-                {
-                    functionReturnValue = false;
-                    return functionReturnValue;
-                }
-                int r = 0;
-                r = DataGridViewDM.CurrentRow.Index;
+                    return false;
+                int r = DataGridViewDM.CurrentRow.Index;
                 // Prefixing "0" turns a DBNull or empty parent ID into "0", giving 0 instead of a
                 // conversion error. A value of 7 becomes "07" and converts to 7.
                 ValueID_loai_rl = Conversions.ToInteger("0" + dv[r][FieldID_loai_rl]);
@@ -272,12 +226,12 @@ namespace ESSUtility
                 // Loads the current row into the Value fields and shows it in the editors. Edit
                 // and Delete rely on ValueID coming from this call.
                 SetValueFromUI();
-                functionReturnValue = true;
+                selected = true;
             }
             catch (Exception)
             {
             }
-            return functionReturnValue;
+            return selected;
         }
 
         /// <summary>
@@ -288,7 +242,7 @@ namespace ESSUtility
         {
             if (cls.CheckExist_Ma(TableName, FieldMa, Ma))
             {
-                mdlMsg.Thongbao("\"" + Ma + "\" đã tồn tại!", Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                mdlMsg.Thongbao("\"" + Ma + "\" đã tồn tại!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
                 return true;
             }
             else
@@ -300,28 +254,18 @@ namespace ESSUtility
         private void ShowCaption()
         {
             this.Text = Header;
-            {
-                var withBlock = LabelMa;
-                withBlock.Text = HeadMa;
-            }
-            {
-                var withBlock = LabelTen;
-                withBlock.Text = HeadTen;
-            }
-            {
-                var withBlock = lblCap;
-                withBlock.Text = HeadCap;
-            }
+            LabelMa.Text = HeadMa;
+            LabelTen.Text = HeadTen;
+            lblCap.Text = HeadCap;
         }
 
         private void frmESS_DM_Load(object sender, EventArgs e)
         {
             try
             {
-                var loaicls = new clsDanh_muc();
                 // The parent list is copied into a two-column table holding only the ID and name,
                 // then used to fill the combo.
-                var loai = loaicls.CatalogueLoad("dmLoaiRenLuyen", "", "", "");
+                var loai = cls.CatalogueLoad("dmLoaiRenLuyen", "", "", "");
                 var table = new System.Data.DataTable();
                 table.Columns.Add(FieldID_loai_rl, typeof(int));
                 table.Columns.Add("Ten_loai");
@@ -343,16 +287,15 @@ namespace ESSUtility
             }
             catch (Exception ex)
             {
-                mdlMsg.Thongbao(ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
         private void frmESS_DM_Paint(object sender, PaintEventArgs e)
         {
-            Brush brush;
             // The gradient is vertical (90 degrees) between the two shared background colours,
             // sized to the whole form.
-            brush = new LinearGradientBrush(new Rectangle(0, 0, this.Width, this.Height), mdlCommon.gBgColor1, mdlCommon.gBgColor2, 90.0F);
+            Brush brush = new LinearGradientBrush(new Rectangle(0, 0, this.Width, this.Height), mdlCommon.gBgColor1, mdlCommon.gBgColor2, 90.0F);
             e.Graphics.FillRectangle(brush, 0, 0, this.Width, this.Height);
             brush.Dispose();
         }
@@ -410,7 +353,7 @@ namespace ESSUtility
             }
             catch (Exception ex)
             {
-                mdlMsg.Thongbao(ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
         private void cmdSave_Click(object sender, EventArgs e)
@@ -461,11 +404,11 @@ namespace ESSUtility
                 }
                 // Shown only when the save went through: a duplicate code leaves add or edit set.
                 if (!add && !edit)
-                    mdlMsg.Thongbao("Bạn đã cập nhật thành công !", Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                    mdlMsg.Thongbao("Bạn đã cập nhật thành công !", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
             catch (Exception ex)
             {
-                mdlMsg.Thongbao(ex.Message, Microsoft.VisualBasic.MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter);
             }
         }
 
