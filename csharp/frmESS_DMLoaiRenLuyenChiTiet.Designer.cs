@@ -504,7 +504,7 @@ namespace ESSUtility
             [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
-                KeyPressEventHandler eventHandler = new KeyPressEventHandler(txtKhoa_hoc_KeyPress);
+                KeyPressEventHandler eventHandler = new KeyPressEventHandler(txtOther_KeyPress);
                 if (_txtOther != null)
                 {
                     _txtOther.KeyPress -= eventHandler;
@@ -736,7 +736,7 @@ namespace ESSUtility
             [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
-                EventHandler eventHandler = new EventHandler(this.DataGridViewDM_SelectionChanged);
+                EventHandler eventHandler = new EventHandler(this.DataGridViewDM_CurrentCellChanged);
                 if (_DataGridViewDM != null)
                 {
                     _DataGridViewDM.CurrentCellChanged -= eventHandler;

@@ -38,7 +38,7 @@ namespace ESSUtility
         private string ValueMa = "";
         private string ValueTen = "";
         private string ValueOther = "";
-        private void txtKhoa_hoc_KeyPress(object sender, KeyPressEventArgs e)
+        private void txtOther_KeyPress(object sender, KeyPressEventArgs e)
         {
             // Setting Handled to true suppresses the typed character in the score box.
             e.Handled = mdlCommon.HandleNumberKey(e.KeyChar, "-");
@@ -426,9 +426,9 @@ namespace ESSUtility
         }
 
         /// <summary>
-        /// Wired to CurrentCellChanged, so moving the cursor in the grid refreshes the editors.
+        /// Moving the cursor in the grid refreshes the editors.
         /// </summary>
-        private void DataGridViewDM_SelectionChanged(object sender, EventArgs e)
+        private void DataGridViewDM_CurrentCellChanged(object sender, EventArgs e)
         {
             if (!loaded)
                 return;
