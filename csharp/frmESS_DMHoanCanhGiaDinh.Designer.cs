@@ -20,7 +20,7 @@ namespace ESSUtility
         {
             try
             {
-                if (disposing && components is object)
+                if (disposing && components != null)
                 {
                     components.Dispose();
                 }

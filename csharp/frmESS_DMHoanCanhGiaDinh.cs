@@ -1,7 +1,6 @@
 using System;
 using System.Drawing;
 using System.Windows.Forms;
-using ESSUtility;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 
@@ -13,12 +12,10 @@ namespace ESSUtility
         {
             Load += new EventHandler(frmESS_DM_Load);
             Paint += new PaintEventHandler(frmESS_DM_Paint);
-            @add = false;
+            add = false;
             edit = false;
             loaded = false;
             cls = new clsDanh_muc();
-            CurrentID = "";
-            Index = -1;
             ValueID = 0;
             ValueMa = "";
             ValueTen = "";
@@ -39,8 +36,6 @@ namespace ESSUtility
         private const string HeadTen = "Tên hoàn cảnh";
         private const string HeadMota = "Mô tả";
         private clsDanh_muc cls;
-        private string CurrentID;
-        private int Index;
         private int ValueID;
         private string ValueMa;
         private string ValueTen;
@@ -111,53 +106,46 @@ namespace ESSUtility
 
         private bool ValidForm()
         {
-            bool functionReturnValue;
             // Kiểm tra nhập
-            functionReturnValue = true;
+            bool valid = true;
             // Xóa lỗi cũ
             ErrorProvider1.Clear();
-            if ((txtMa.Text ?? "") == "")
+            if (txtMa.Text == "")
             {
                 ErrorProvider1.SetError(txtMa, "Bạn phải nhập mã!");
                 txtMa.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
 
-            if ((txtTen.Text ?? "") == "")
+            if (txtTen.Text == "")
             {
-                {
-                    ErrorProvider1.SetError(txtTen, "Bạn phải nhập tên!");
-                    txtTen.Focus();
-                    functionReturnValue = false;
-                }
+                ErrorProvider1.SetError(txtTen, "Bạn phải nhập tên!");
+                txtTen.Focus();
+                valid = false;
             }
 
             if (txtMa.Text.Length > 20)
             {
-                ErrorProvider1.SetError(txtMa, "Mã quá dài, chỉ được nhập " + Conversions.ToString(20) + " ký tự!");
+                ErrorProvider1.SetError(txtMa, "Mã quá dài, chỉ được nhập 20 ký tự!");
                 txtMa.Focus();
-                functionReturnValue = false;
+                valid = false;
             }
 
             if (txtTen.Text.Length > 50)
             {
-                {
-                    ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập " + Conversions.ToString(50) + " ký tự!");
-                    txtTen.Focus();
-                    functionReturnValue = false;
-                }
+                ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập 50 ký tự!");
+                txtTen.Focus();
+                valid = false;
             }
 
             if (txtMoTa.Text.Length > 500)
             {
-                {
-                    ErrorProvider1.SetError(txtMoTa, "Mô tả quá dài, chỉ được nhập " + Conversions.ToString(500) + " ký tự!");
-                    txtMoTa.Focus();
-                    functionReturnValue = false;
-                }
+                ErrorProvider1.SetError(txtMoTa, "Mô tả quá dài, chỉ được nhập 500 ký tự!");
+                txtMoTa.Focus();
+                valid = false;
             }
 
-            return functionReturnValue;
+            return valid;
         }
 
         private void VisibleCmd(bool status)
@@ -188,7 +176,7 @@ namespace ESSUtility
         private bool CheckSelectedGridView()
         {
             var currentRow = DataGridViewDM.CurrentRow;
-            if (currentRow is object)
+            if (currentRow != null)
             {
                 ValueID = Conversions.ToInteger(currentRow.Cells[FieldID].Value);
                 ValueMa = currentRow.Cells[FieldMa].Value.ToString();
@@ -260,9 +248,8 @@ namespace ESSUtility
                 txtMoTa.Text = "";
                 add = true;
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-              
             }
         }
 
@@ -270,15 +257,15 @@ namespace ESSUtility
         {
             try
             {
-                if (CheckSelectedGridView() == false)
+                if (!CheckSelectedGridView())
                     return;
                 EnableTextBox(true);
                 VisibleCmd(false);
                 DataGridViewDM.Enabled = false;
                 edit = true;
             }
-            catch (Exception ex)
-            {              
+            catch (Exception)
+            {
             }
         }
 
@@ -302,43 +289,36 @@ namespace ESSUtility
         {
             try
             {
-                if (ValidForm() == false)
+                if (!ValidForm())
                     return;
                 if (add)
                 {
+                    GetValueFromUI();
+                    if (!CheckExist(ValueMa))
                     {
-                        GetValueFromUI();
-                        if (CheckExist(ValueMa) == false)
-                        {
-                            cls.CatalogueInsert(TableName, FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
-                            ReloadDataGridView();
-                            add = false;
-                        }
+                        cls.CatalogueInsert(TableName, FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
+                        ReloadDataGridView();
+                        add = false;
                     }
                 }
                 else if (edit)
                 {
-                    if ((ValueMa ?? "") != (txtMa.Text ?? ""))
+                    if (ValueMa != txtMa.Text)
                     {
+                        if (!CheckExist(txtMa.Text))
                         {
-                            if (CheckExist(txtMa.Text) == false)
-
-                            {
-                                GetValueFromUI();
-                                cls.CatalogueUpdate(TableName, FieldID, Conversions.ToString(ValueID), FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
-                                ReloadDataGridView();
-                                edit = false;
-                            }
+                            GetValueFromUI();
+                            cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
+                            ReloadDataGridView();
+                            edit = false;
                         }
                     }
                     else
                     {
-                        {
-                            GetValueFromUI();
-                            cls.CatalogueUpdate(TableName, FieldID, Conversions.ToString(ValueID), FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
-                            ReloadDataGridView();
-                            edit = false;
-                        }
+                        GetValueFromUI();
+                        cls.CatalogueUpdate(TableName, FieldID, ValueID.ToString(), FieldMa, ValueMa, FieldTen, ValueTen, FieldMoTa, ValueMoTa);
+                        ReloadDataGridView();
+                        edit = false;
                     }
                 }
             }
