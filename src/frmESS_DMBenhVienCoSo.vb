@@ -50,7 +50,7 @@ Public Class frmESS_DMBenhVienCoSo
             ' that order. Doubling quotes keeps text such as O'Neil inside the literal; the N
             ' prefix keeps Vietnamese characters.
             Dim strSql = "Insert into dmDonViBenhVien values(N'" & txtMaBV.Text.Trim().Replace("'", "''") & "' , N'" & txtTenBV.Text.Trim().Replace("'", "''") & "')"
-            Dim Re As Integer = Connect.Execute(strSql)
+            Connect.Execute(strSql)
             Thongbao("Thêm mới thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             btnAdd.Visible = True
             btnSaveAdd.Visible = False
@@ -77,7 +77,7 @@ Public Class frmESS_DMBenhVienCoSo
             ' The row is matched by the code it had when Edit was clicked, so the code itself may change.
             Dim strSql = "Update dmDonViBenhVien set mabenhvien = N'" & txtMaBV.Text.Trim().Replace("'", "''") & "' , tenbenhvien =  N'" & txtTenBV.Text.Trim().Replace("'", "''") &
                          "' where mabenhvien = N'" & MaBVDangSua.Replace("'", "''") & "'"
-            Dim Re As Integer = Connect.Execute(strSql)
+            Connect.Execute(strSql)
             Thongbao("Sửa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             btnEdit.Visible = True
             btnSaveEdit.Visible = False
@@ -109,7 +109,7 @@ Public Class frmESS_DMBenhVienCoSo
         Try
             ' Deletes only the focused row; rows ticked in the Chọn column are ignored.
             Dim strSql = "Delete dmDonViBenhVien where mabenhvien = N'" & grvDMBenhVien.GetFocusedDataRow()("MaBenhVien").ToString.Trim().Replace("'", "''") & "'"
-            Dim Re As Integer = Connect.Execute(strSql)
+            Connect.Execute(strSql)
             Thongbao("Xóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             btnEdit.Visible = True
             btnSaveEdit.Visible = False

@@ -20,8 +20,6 @@ Public Class frmESS_DMDoanVien
 #End Region
 #Region "Members"
     Dim cls As New clsDanh_muc
-    Dim CurrentID As String = ""
-    Dim Index As Integer = -1
 #End Region
 
 #Region "Values"
@@ -85,8 +83,6 @@ Public Class frmESS_DMDoanVien
         ValueTen = txtTen.Text
     End Sub
     Private Function ValidForm() As Boolean
-
-        Dim errorMessage As String = ""
         Dim pass As Boolean = True
         ErrorProvider1.Clear()
         If txtTen.Text = "" Then
@@ -103,7 +99,7 @@ Public Class frmESS_DMDoanVien
         ' SetError on txtTen replaces the empty-name message. MaxLength also limits typing to 50,
         ' but text assigned from code is not held to that limit.
         If txtTen.Text.Length > 50 Then
-            ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập " & 50 & " ký tự!")
+            ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập 50 ký tự!")
             txtTen.Focus()
             pass = False
         End If

@@ -20,9 +20,6 @@ Public Class frmESS_DMGiaiThuongNCKH
 
     Dim add As Boolean = False, edit As Boolean = False, loaded As Boolean = False
 
-    Dim CurrentID As String = ""
-    Dim Index As Integer = -1
-
     Dim ValueID As Integer = 0
     Dim ValueTen As String = ""
     Dim ValueDiem As Double = 0
@@ -88,7 +85,6 @@ Public Class frmESS_DMGiaiThuongNCKH
     End Sub
 
     Private Function ValidForm() As Boolean
-        Dim strError As String = ""
         ValidForm = True
         ErrorProvider1.Clear()
         If txtTen.Text = "" Then
@@ -107,7 +103,7 @@ Public Class frmESS_DMGiaiThuongNCKH
 
         'check length
         If txtTen.Text.Length > 50 Then
-            ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập " + CStr(50) + " ký tự!")
+            ErrorProvider1.SetError(txtTen, "Tên quá dài, chỉ được nhập 50 ký tự!")
             txtTen.Focus()
             ValidForm = False
         End If

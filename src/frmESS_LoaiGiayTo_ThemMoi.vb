@@ -16,7 +16,6 @@ Public Class frmESS_LoaiGiayTo_ThemMoi
         ValueTen = txtTen_lua_chon.Text
     End Sub
     Private Function ValidForm() As Boolean
-        Dim text_msg As String = ""
         Dim ret As Boolean = True
         ErrorProvider1.Clear()
         If txtTen_lua_chon.Text = "" Then
