@@ -14,7 +14,6 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
     ''' </summary>
     Dim add As Boolean = False
     Dim edit As Boolean = False
-    Private loaded As Boolean = False
 #End Region
 
     Private Sub frmESS_DMDanhSachCanBoNgoaiTruong_SDH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -135,7 +134,6 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Try
-            Dim cmd As New clsDanh_muc
             ' Validation runs before either branch, so an empty code or name never reaches insert
             ' or update.
             If Not ValidForm() Then
@@ -144,23 +142,23 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
             If add = True Then
                 'kiem tra xem da ton tai hay chua
                 If Not CheckExist(txtMa_cb.Text) Then
-                    Dim objNB As New ESS.Bussines.CanBoNgoaiTruong_Bussines
-                    Dim objct As New ESS.Objects.ESSCanBoNgoaiTruong
-                    objct.Ma_cb = txtMa_cb.Text
-                    objct.Ho_ten = txtHo_ten.Text
-                    objct.Ngay_sinh = dtpNgay_sinh.Value
+                    Dim objBussines As New ESS.Bussines.CanBoNgoaiTruong_Bussines
+                    Dim objCanBo As New ESS.Objects.ESSCanBoNgoaiTruong
+                    objCanBo.Ma_cb = txtMa_cb.Text
+                    objCanBo.Ho_ten = txtHo_ten.Text
+                    objCanBo.Ngay_sinh = dtpNgay_sinh.Value
                     ' If no item is selected, CInt(Nothing) gives 0 and CStr(Nothing) gives
                     ' Nothing, and those values are stored as they are.
-                    objct.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
-                    objct.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
-                    objct.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
-                    objct.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
-                    objct.So_tai_khoan = txtSo_tai_khoan.Text
-                    objct.Ngan_hang = txtNgan_hang.Text
-                    objct.Ma_so_thue = txtMa_so_thue.Text
-                    objct.SDT = txtSDT.Text
-                    objct.Email = txtEmail.Text
-                    If objNB.CanBoNgoaiTruong_Insert(objct) <> 0 Then
+                    objCanBo.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
+                    objCanBo.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
+                    objCanBo.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
+                    objCanBo.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
+                    objCanBo.So_tai_khoan = txtSo_tai_khoan.Text
+                    objCanBo.Ngan_hang = txtNgan_hang.Text
+                    objCanBo.Ma_so_thue = txtMa_so_thue.Text
+                    objCanBo.SDT = txtSDT.Text
+                    objCanBo.Email = txtEmail.Text
+                    If objBussines.CanBoNgoaiTruong_Insert(objCanBo) <> 0 Then
                         Thongbao("Thêm mới thành công", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                     End If
                     ' The grid reloads even when the insert returns 0, which leaves the form in
@@ -180,42 +178,42 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
 
                         If Not CheckExist(txtMa_cb.Text) Then
 
-                            Dim sb As New ESS.Bussines.CanBoNgoaiTruong_Bussines
-                            Dim insObjct As New ESS.Objects.ESSCanBoNgoaiTruong
-                            insObjct.Ma_cb = txtMa_cb.Text
-                            insObjct.Ho_ten = txtHo_ten.Text
-                            insObjct.Ngay_sinh = dtpNgay_sinh.Value
-                            insObjct.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
-                            insObjct.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
-                            insObjct.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
-                            insObjct.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
-                            insObjct.So_tai_khoan = txtSo_tai_khoan.Text
-                            insObjct.Ngan_hang = txtNgan_hang.Text
-                            insObjct.Ma_so_thue = txtMa_so_thue.Text
-                            insObjct.SDT = txtSDT.Text
-                            insObjct.Email = txtEmail.Text
-                            If sb.CanBoNgoaiTruong_Update(insObjct) <> 0 Then
+                            Dim objBussines As New ESS.Bussines.CanBoNgoaiTruong_Bussines
+                            Dim objCanBo As New ESS.Objects.ESSCanBoNgoaiTruong
+                            objCanBo.Ma_cb = txtMa_cb.Text
+                            objCanBo.Ho_ten = txtHo_ten.Text
+                            objCanBo.Ngay_sinh = dtpNgay_sinh.Value
+                            objCanBo.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
+                            objCanBo.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
+                            objCanBo.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
+                            objCanBo.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
+                            objCanBo.So_tai_khoan = txtSo_tai_khoan.Text
+                            objCanBo.Ngan_hang = txtNgan_hang.Text
+                            objCanBo.Ma_so_thue = txtMa_so_thue.Text
+                            objCanBo.SDT = txtSDT.Text
+                            objCanBo.Email = txtEmail.Text
+                            If objBussines.CanBoNgoaiTruong_Update(objCanBo) <> 0 Then
                                 Thongbao("Cập nhật thành công", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                             End If
                             ReloadDataGridView()
                             edit = False
                         End If
                     Else
-                        Dim sb As New ESS.Bussines.CanBoNgoaiTruong_Bussines
-                        Dim insObjct As New ESS.Objects.ESSCanBoNgoaiTruong
-                        insObjct.Ma_cb = txtMa_cb.Text
-                        insObjct.Ho_ten = txtHo_ten.Text
-                        insObjct.Ngay_sinh = dtpNgay_sinh.Value
-                        insObjct.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
-                        insObjct.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
-                        insObjct.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
-                        insObjct.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
-                        insObjct.So_tai_khoan = txtSo_tai_khoan.Text
-                        insObjct.Ngan_hang = txtNgan_hang.Text
-                        insObjct.Ma_so_thue = txtMa_so_thue.Text
-                        insObjct.SDT = txtSDT.Text
-                        insObjct.Email = txtEmail.Text
-                        If sb.CanBoNgoaiTruong_Update(insObjct) <> 0 Then
+                        Dim objBussines As New ESS.Bussines.CanBoNgoaiTruong_Bussines
+                        Dim objCanBo As New ESS.Objects.ESSCanBoNgoaiTruong
+                        objCanBo.Ma_cb = txtMa_cb.Text
+                        objCanBo.Ho_ten = txtHo_ten.Text
+                        objCanBo.Ngay_sinh = dtpNgay_sinh.Value
+                        objCanBo.ID_gioi_tinh = CInt(cmbID_gioi_tinh.SelectedValue)
+                        objCanBo.CQ_CongTac = CStr(cbbCoQuan.SelectedValue)
+                        objCanBo.ID_hoc_ham = CInt(cmbID_hoc_ham.SelectedValue)
+                        objCanBo.ID_hoc_vi = CInt(cmbID_hoc_vi.SelectedValue)
+                        objCanBo.So_tai_khoan = txtSo_tai_khoan.Text
+                        objCanBo.Ngan_hang = txtNgan_hang.Text
+                        objCanBo.Ma_so_thue = txtMa_so_thue.Text
+                        objCanBo.SDT = txtSDT.Text
+                        objCanBo.Email = txtEmail.Text
+                        If objBussines.CanBoNgoaiTruong_Update(objCanBo) <> 0 Then
                             Thongbao("Cập nhật thành công", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                         End If
                         ReloadDataGridView()
@@ -237,7 +235,6 @@ Public Class frmESS_DMDanhSachCanBoNgoaiTruong_SDH
     ''' failing field.
     ''' </summary>
     Private Function ValidForm() As Boolean
-        Dim ss As String = ""
         ValidForm = True
         ErrorProvider1.Clear()
 
