@@ -38,6 +38,7 @@ Module Program
                 Else
                     screen.ShowDialog(Connect.SelectTable("SELECT * FROM dmLoaiThuChi WHERE ID_thu_chi = @p0", CInt(args(1))).Rows(0))
                 End If
+                screen.Dispose()
         End Select
         Return 0
     End Function
