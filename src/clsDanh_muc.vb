@@ -22,10 +22,7 @@ Namespace ESSUtility
                                         Optional Field3 As String = "", Optional Value3 As String = "",
                                         Optional Field4 As String = "", Optional Value4 As String = "") As Integer
             Dim fields As New List(Of String), values As New List(Of Object)
-            AddPair(fields, values, Field1, Value1)
-            AddPair(fields, values, Field2, Value2)
-            AddPair(fields, values, Field3, Value3)
-            AddPair(fields, values, Field4, Value4)
+            AddPairs(fields, values, Field1, Value1, Field2, Value2, Field3, Value3, Field4, Value4)
             Dim names = Enumerable.Range(0, fields.Count).Select(Function(i) "@p" & i)
             Return Connect.Execute("INSERT INTO " & TableName & " (" & String.Join(", ", fields) & ") VALUES (" & String.Join(", ", names) & ")", values.ToArray())
         End Function
@@ -35,10 +32,7 @@ Namespace ESSUtility
                                         Field2 As String, Value2 As String, Optional Field3 As String = "", Optional Value3 As String = "",
                                         Optional Field4 As String = "", Optional Value4 As String = "") As Integer
             Dim fields As New List(Of String), values As New List(Of Object)
-            AddPair(fields, values, Field1, Value1)
-            AddPair(fields, values, Field2, Value2)
-            AddPair(fields, values, Field3, Value3)
-            AddPair(fields, values, Field4, Value4)
+            AddPairs(fields, values, Field1, Value1, Field2, Value2, Field3, Value3, Field4, Value4)
             Dim sets = fields.Select(Function(f, i) f & " = @p" & i)
             values.Add(ID)
             Return Connect.Execute("UPDATE " & TableName & " SET " & String.Join(", ", sets) & " WHERE " & FieldID & " = @p" & fields.Count, values.ToArray())
@@ -54,10 +48,13 @@ Namespace ESSUtility
             Return Connect.SelectTable("SELECT 1 FROM " & TableName & " WHERE " & Field & " = @p0", Value).Rows.Count > 0
         End Function
 
-        Private Shared Sub AddPair(fields As List(Of String), values As List(Of Object), field As String, value As String)
-            If field = "" Then Return
-            fields.Add(field)
-            values.Add(value)
+        ''' <summary>Adds each field/value pair of fieldsAndValues (field, value, field, value, ...) whose field is not empty.</summary>
+        Private Shared Sub AddPairs(fields As List(Of String), values As List(Of Object), ParamArray fieldsAndValues As String())
+            For i = 0 To fieldsAndValues.Length - 1 Step 2
+                If fieldsAndValues(i) = "" Then Continue For
+                fields.Add(fieldsAndValues(i))
+                values.Add(fieldsAndValues(i + 1))
+            Next
         End Sub
     End Class
 End Namespace
